@@ -291,16 +291,16 @@ Partial Public Class mFrmSK_DENP_DISP
     Dim Row As DataRow
 
     'ＦＰ表示中ﾒｯｾｰｼﾞ
-    mcntFPstrMsg = ""
+    CntFP.mcntFPstrMsg = ""
 
     ' When there are no rows this is -1, so the loop is skipped and the header fields are not
     ' refreshed.
     intMLpp = mdtbData.Rows.Count - 1
 
-    cntsubFP_Disp(5)
+    CntFP.cntsubFP_Disp(5)
 
-    mcntFPintPbar(0) = intMLpp
-    mcntFPintPbar(1) = 0
+    CntFP.mcntFPintPbar(0) = intMLpp
+    CntFP.mcntFPintPbar(1) = 0
 
     ' The grid stays hidden while rows are filled and is shown again after the loop.
     mrsDENP.Visible = False
@@ -312,8 +312,8 @@ Partial Public Class mFrmSK_DENP_DISP
     lblErrAll.Text = "エラー明細"
 
     For intCntGYO = 0 To intMLpp
-      mcntFPintPbar(1) = intCntGYO
-      cntsubFP_Disp(6)
+      CntFP.mcntFPintPbar(1) = intCntGYO
+      CntFP.cntsubFP_Disp(6)
 
       Row = mdtbData.Rows(intCntGYO)
 
@@ -357,9 +357,9 @@ Partial Public Class mFrmSK_DENP_DISP
     mrsDENP.Visible = True
     mrsDENP.Focus()
 
-    mcntFPintPbar(0) = 0
+    CntFP.mcntFPintPbar(0) = 0
     ' With the maximum set back to 0, this call clears the progress display.
-    cntsubFP_Disp(6)
+    CntFP.cntsubFP_Disp(6)
 
     'ファンクション表示
     Fkey(C_検索) = True
@@ -506,14 +506,14 @@ Partial Public Class mFrmSK_DENP_DISP
 
 
     'ＦＰ表示中ﾒｯｾｰｼﾞ
-    mcntFPstrMsg = ""
+    CntFP.mcntFPstrMsg = ""
 
     intMLpp = mdtbData.Rows.Count - 1
 
-    cntsubFP_Disp(5)
+    CntFP.cntsubFP_Disp(5)
 
-    mcntFPintPbar(0) = intMLpp
-    mcntFPintPbar(1) = 0
+    CntFP.mcntFPintPbar(0) = intMLpp
+    CntFP.mcntFPintPbar(1) = 0
 
     lblErrAll.Visible = True
     lblErr.Visible = False
@@ -524,8 +524,8 @@ Partial Public Class mFrmSK_DENP_DISP
     mrsDENP.RowCount = mdtbData.Rows.Count
 
     For intCntGYO = 0 To intMLpp
-      mcntFPintPbar(1) = intCntGYO
-      cntsubFP_Disp(6)
+      CntFP.mcntFPintPbar(1) = intCntGYO
+      CntFP.cntsubFP_Disp(6)
 
       Row = mdtbData.Rows(intCntGYO)
 
@@ -572,8 +572,8 @@ Partial Public Class mFrmSK_DENP_DISP
     mrsDENP.Visible = True
     mrsDENP.Focus()
 
-    mcntFPintPbar(0) = 0
-    cntsubFP_Disp(6)
+    CntFP.mcntFPintPbar(0) = 0
+    CntFP.cntsubFP_Disp(6)
 
   End Sub
 
