@@ -818,6 +818,8 @@ Partial Public Class mFrmSK_DENP_DISP
         Dim strRet As String = ""
 
         If blnFlag And intMEIS = 0 Then
+        Else
+            strRet = clsCommDB.FncSQL_Name(mcnnMate, "SELECT NM FROM KIKAK WHERE KAISYA = :KAISYA AND BUMON = :BUMON AND CD = :CD AND MEIS = :MEIS", gintInKaisya, intBumon, intCD, intMEIS)
         End If
 
         Return strRet
@@ -825,7 +827,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
     'ラベル名称取得
     Private Function FncLBCNT_Get(ByVal intCD As Integer) As String
-        Dim strRet As String = ""
+        Dim strRet As String = clsCommDB.FncSQL_Name(mcnnMate, "SELECT NM FROM LBCNT WHERE KAISYA = :KAISYA AND CD = :CD", gintInKaisya, intCD)
 
         Return strRet
     End Function
