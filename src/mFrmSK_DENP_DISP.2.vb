@@ -48,6 +48,7 @@ Partial Public Class mFrmSK_DENP_DISP
             'DB処理準備
             If gobjCommDB.pfc共通開始(Nothing) = False Then
                 MsgBox("プログラム開始できませんでした。強制終了いたします。")
+                mbln強制終了 = True
                 Me.Close()
                 Exit Sub
             End If

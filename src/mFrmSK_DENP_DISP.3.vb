@@ -179,6 +179,9 @@ Partial Public Class mFrmSK_DENP_DISP
 
         Dim i As Integer
 
+        ' A start that Load ended (settings or database unavailable) shows nothing.
+        If mbln強制終了 = True Then Exit Sub
+
         'フォーム初期化
         'ファンクションキー初期化
         CntFP.mcntFP_Init()
