@@ -1,8 +1,5 @@
 Option Explicit On
 
-Imports System.IO
-Imports System.Text
-Imports System.Text.RegularExpressions
 Imports Oracle.DataAccess.Client
 
 Namespace clsCommDB

@@ -135,13 +135,6 @@ Namespace GrapeCity.Win.MultiRow
         Inherits Cell
         Public Property ShowSpinButton As CellButtonVisibility
         Public Property ThousandsSeparator As Boolean
-
-        Friend Overrides Function Text(ByVal rowIndex As Integer) As String
-            If TypeOf Value Is Double AndAlso Source IsNot Nothing AndAlso CType(Source, NumericUpDownCell).ThousandsSeparator Then
-                Return CDbl(Value).ToString("#,##0")
-            End If
-            Return MyBase.Text(rowIndex)
-        End Function
     End Class
     Public Class RowHeaderCell
         Inherits Cell
@@ -199,11 +192,9 @@ Namespace GrapeCity.Win.MultiRow
     Public Class CellEventArgs
         Inherits EventArgs
         Public ReadOnly Property RowIndex As Integer
-        Public ReadOnly Property CellIndex As Integer
         Public ReadOnly Property CellName As String
-        Public Sub New(ByVal rowIndex As Integer, ByVal cellIndex As Integer, ByVal cellName As String)
+        Public Sub New(ByVal rowIndex As Integer, ByVal cellName As String)
             Me.RowIndex = rowIndex
-            Me.CellIndex = cellIndex
             Me.CellName = cellName
         End Sub
     End Class
@@ -386,10 +377,9 @@ Namespace GrapeCity.Win.MultiRow
             If mobjTemplate Is Nothing OrElse e.Y < HeaderHeight Then Return
             Dim intRow As Integer = mobjScroll.Value + (e.Y - HeaderHeight) \ RowHeight
             If intRow >= Rows.Count Then Return
-            For i As Integer = 0 To Rows(intRow).Cells.Count - 1
-                Dim objCell As Cell = Rows(intRow).Cells(i)
+            For Each objCell As Cell In Rows(intRow).Cells
                 If TypeOf objCell Is ButtonCell AndAlso New Rectangle(objCell.Location.X, RowTop(intRow) + objCell.Location.Y, objCell.Size.Width, objCell.Size.Height).Contains(e.Location) Then
-                    RaiseEvent CellContentClick(Me, New CellEventArgs(intRow, i, objCell.Name))
+                    RaiseEvent CellContentClick(Me, New CellEventArgs(intRow, objCell.Name))
                 End If
             Next
         End Sub

@@ -4,7 +4,6 @@
 ' IFNULL, DECODE is a registered function with Oracle's rule, and each X.COL(+) condition of a
 ' comma-separated FROM list moves into a LEFT JOIN of alias X. Parameters (:NAME) pass through.
 Imports System.Data.Common
-Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
 Namespace Oracle.DataAccess.Client
@@ -32,7 +31,6 @@ Namespace Oracle.DataAccess.Client
     End Class
 
     Public Class OracleConnection
-        Implements IDisposable
 
         Friend ReadOnly mobjSqlite As New SqliteConnection
         Public Property ConnectionString As String
@@ -56,10 +54,6 @@ Namespace Oracle.DataAccess.Client
         Public Sub Close()
             mobjSqlite.Close()
         End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            mobjSqlite.Dispose()
-        End Sub
     End Class
 
     Public Class OracleParameterCollection
@@ -71,7 +65,6 @@ Namespace Oracle.DataAccess.Client
     End Class
 
     Public Class OracleCommand
-        Implements IDisposable
 
         Public Property CommandText As String
         Public Property Connection As OracleConnection
@@ -85,9 +78,6 @@ Namespace Oracle.DataAccess.Client
             Return New OracleDataReader(objCmd.ExecuteReader())
         End Function
 
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
-
         ''' <summary>Rewrites an Oracle statement into one that SQLite runs with the same result.</summary>
         Friend Shared Function ToSqlite(ByVal strSQL As String) As String
             Const OPT As RegexOptions = RegexOptions.IgnoreCase Or RegexOptions.Singleline
@@ -95,15 +85,9 @@ Namespace Oracle.DataAccess.Client
             If Not strSQL.Contains("(+)") Then Return strSQL
             Dim objParts As Match = Regex.Match(strSQL, "^(?<head>.*?\bFROM\s)(?<from>.*?)\bWHERE\b(?<where>.*?)(?<tail>\b(GROUP|ORDER)\s+BY\b.*)?$", OPT)
 
-            ' The conditions, split on AND, but not on the AND of a BETWEEN.
-            Dim lstConds As New List(Of String)
-            For Each strPart As String In Regex.Split(objParts.Groups("where").Value, "\bAND\b", OPT)
-                If lstConds.Count > 0 AndAlso Regex.IsMatch(lstConds(lstConds.Count - 1), "\bBETWEEN\s+\S+\s*$", OPT) Then
-                    lstConds(lstConds.Count - 1) &= " AND " & strPart
-                Else
-                    lstConds.Add(strPart)
-                End If
-            Next
+            ' The conditions, split on AND. The AND of a BETWEEN splits too, but its two halves stay
+            ' side by side in WHERE and are joined by AND again.
+            Dim lstConds() As String = Regex.Split(objParts.Groups("where").Value, "\bAND\b", OPT)
 
             Dim dicOuter As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
             Dim lstWhere As New List(Of String)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports System.Text
 Imports Mono.Data.Sqlite
 
 ''' <summary>

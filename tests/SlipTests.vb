@@ -130,7 +130,8 @@ Public Class SlipTests
     Public Sub Slip39_Stocktaking_ErrorRowColouredAndNamed()
         mfrm = ShowSlip("gintInDenpNo=39", "gintInKubn=1", "gintInSdate=20240406", "gintInSEQ=3901")
         Assert.AreEqual("ＨＴ|12|5", mfrm.txtCond3.Text & "|" & mfrm.txtCond1.Text & "|" & mfrm.txtCond2.Text)
-        Assert.AreEqual("|商品ナシ", RowText(mfrm.mrsDENP, 0, "D3") & "|" & RowText(mfrm.mrsDENP, 1, "D3"))
+        ' Size code 0 shows blank, though SNAME names it.
+        Assert.AreEqual("|商品ナシ| ", RowText(mfrm.mrsDENP, 0, "D3") & "|" & RowText(mfrm.mrsDENP, 1, "D3", "U4"))
         Assert.IsTrue(Orange(1, 14))
         Assert.IsFalse(Orange(0, 14))
     End Sub
