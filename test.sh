@@ -4,7 +4,8 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/Tests.vbproj -nologo -v q
 export MONO_IOMAP=all
-runner=$(ls ~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe)
+packages=$(dotnet nuget locals global-packages --list | sed "s/^global-packages: //")
+runner="$packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe"
 set +e
 xvfb-run -a mono "$runner" tests/bin/Debug/net48/Tests.dll --inprocess --noresult | tee /tmp/nunit.out
 rc=${PIPESTATUS[0]}
