@@ -252,7 +252,7 @@ Namespace GrapeCity.Win.MultiRow
                     Rows.RemoveAt(Rows.Count - 1)
                 End While
                 While Rows.Count < value
-                    Dim objRow As New Row With {.Height = mobjTemplate.Row.Height}
+                    Dim objRow As New Row
                     For Each objCell As Cell In mobjTemplate.Row.Cells
                         Dim objCopy As Cell = CType(Activator.CreateInstance(objCell.GetType()), Cell)
                         objCopy.Name = objCell.Name
