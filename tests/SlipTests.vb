@@ -1,4 +1,3 @@
-Imports Oracle.DataAccess.Client
 Imports GrapeCity.Win.MultiRow
 
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
