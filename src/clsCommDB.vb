@@ -68,9 +68,9 @@ Namespace clsCommDB
             Return mblnRead
         End Function
 
-        ''' <summary>Writes the settings back, only when pfc共通開始 read them.</summary>
+        ''' <summary>Writes the settings back, only when pfc共通開始 read them and the connection is open.</summary>
         Public Sub psb共通終了()
-            If mblnRead = False Then Exit Sub
+            If mblnRead = False OrElse mcnnMate.State <> ConnectionState.Open Then Exit Sub
             Using objWriter As New StreamWriter(mstrPATH & C_INI, False, mobjShift_JIS)
                 mobjSerializer.Serialize(objWriter, Xml初期設定)
             End Using

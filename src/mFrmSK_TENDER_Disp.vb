@@ -30,6 +30,8 @@ Public Class mFrmSK_TENDER_Disp
         Me.lvwTender.Location = New System.Drawing.Point(0, 30)
         Me.lvwTender.Size = New System.Drawing.Size(597, 260)
         Me.lvwTender.View = System.Windows.Forms.View.Details
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(597, 337)
         Me.ControlBox = False
         Me.Controls.Add(Me.lvwTender)

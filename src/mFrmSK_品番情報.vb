@@ -61,6 +61,8 @@ Public Class mFrmSK_品番情報
             Me.Controls.Add(lblHeads(i))
             Me.Controls.Add(lblValues(i))
         Next
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(597, 337)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblTitle)

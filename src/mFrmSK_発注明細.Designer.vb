@@ -48,6 +48,8 @@ Partial Class mFrmSK_発注明細
         Me.mrs発注明細.Location = New System.Drawing.Point(0, 66)
         Me.mrs発注明細.Size = New System.Drawing.Size(598, 224)
         Me.mrs発注明細.Template = New FrmSK_DENP_DISP.Template_FrmSK_DENP_DISP発注明細()
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(597, 337)
         Me.ControlBox = False
         Me.Controls.Add(Me.mrs発注明細)

@@ -120,9 +120,12 @@ Partial Public Class SlipTests
 
         WriteSettings()
         File.WriteAllText(IniPath, File.ReadAllText(IniPath, Shift_JIS).Replace(DbPath, "/nonexistent/denp.db"), Shift_JIS)
+        Dim bytSettings() As Byte = File.ReadAllBytes(IniPath)
         strMsg = CloseModal(Sub() mfrm = ShowSlip())
         StringAssert.Contains("データベースに接続できませんでした", strMsg)
+        Pump()
         Assert.IsFalse(mfrm.Visible)
+        Assert.AreEqual(bytSettings, File.ReadAllBytes(IniPath))
     End Sub
 
     <Test>
