@@ -352,7 +352,7 @@ Partial Public Class mFrmSK_DENP_DISP
                 sub買掛支払41_Name_Disp()
                 sub買掛支払41_Make_SQL()
         End Select
-        ' False comes back only when the query returned no rows. In that case the form closes
+        ' False comes back when the query failed or returned no rows. In that case the form closes
         ' straight after being shown.
         If FncGet_Exec() = True Then
             mrsDENP.Visible = True
@@ -466,8 +466,8 @@ Partial Public Class mFrmSK_DENP_DISP
             ' format "######0" has no digit grouping, so 1234 rows appear as "1234".
             CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " " & Format(mdtbData.Rows.Count, "######0") & gobjCommDB.mstrMsg_2
             CntFP.cntsubFP_Disp(5)
+            Return (True)
         End If
-        Return (True)
     End Function
 
 #End Region
@@ -527,6 +527,7 @@ Partial Public Class mFrmSK_DENP_DISP
                     ' this form, not a copy.
                     .mdtbTender = mdtbtender
                     .ShowDialog()
+                    .Dispose()
                 End With
 
                 objMSG = Nothing

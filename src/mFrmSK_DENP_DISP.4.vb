@@ -60,7 +60,7 @@ Partial Public Class mFrmSK_DENP_DISP
         mstrSQL_Where = mstrSQL_Where & "   AND A.SIIRE  = " & gintInSiire
         mstrSQL_Where = mstrSQL_Where & "   AND A.DENP   = " & gintInDenp
 
-        mstrSQL_Group = mstrSQL_Group & " GROUP BY A.S_DATE,A.TENPO,A.KUBN,A.SIIRE,A.DENP,A.MGYO "
+        mstrSQL_Group = " GROUP BY A.S_DATE,A.TENPO,A.KUBN,A.SIIRE,A.DENP,A.MGYO "
 
         mstrSQL_Order = " ORDER BY A.MGYO "
 
@@ -266,7 +266,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.SIZENO =  B.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = I.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = I.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = I.CD(+) "
         End If
         If gintColorNameType = 0 Then
@@ -275,7 +275,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.COLONO =  C.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = H.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = H.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = H.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = H.CD(+) "
         End If
 
@@ -351,9 +351,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
         mstrSQL_Where = " WHERE A.KAISYA = " & gintInKaisya
         mstrSQL_Where = mstrSQL_Where & "  AND A.DELDATE IN( 0,99999999 ) "
-        ' Only KUBN 1 rows are read, whatever gintInKubn holds. KUBN is also left out of the other
-        ' slip filters below.
-        mstrSQL_Where = mstrSQL_Where & "  AND A.KUBN    = 1 "
+        mstrSQL_Where = mstrSQL_Where & "  AND A.KUBN    = " & gintInKubn
         mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = B.KAISYA(+) "
         ' When this is nonzero, product names come from the SYOHN rows with TENPO 0 rather than
         ' from the slip's store.
@@ -378,7 +376,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.SIZENO = F.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = I.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = I.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = I.CD(+) "
         End If
         If gintColorNameType = 0 Then
@@ -387,7 +385,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.COLONO = G.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = H.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = H.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = H.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = H.CD(+) "
         End If
 

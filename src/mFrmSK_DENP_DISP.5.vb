@@ -334,9 +334,9 @@ Partial Public Class mFrmSK_DENP_DISP
                 Try
                     'デシリアライズ
                     ' 読み込む
-                    Dim readfile As New StreamReader(strXml_File, Shift_JIS)
-                    Xml設定 = serializer.Deserialize(readfile)
-                    readfile.Close()
+                    Using readfile As New StreamReader(strXml_File, Shift_JIS)
+                        Xml設定 = serializer.Deserialize(readfile)
+                    End Using
                     ' The loaded settings are copied into the arrays only after a successful
                     ' deserialize.
                     subXml_To_Array()

@@ -482,7 +482,8 @@ Partial Public Class mFrmSK_DENP_DISP
         mstrSQL_Where &= "   AND A.KUBN   = " & gintInKubn
         mstrSQL_Where &= "   AND A.SIIRE  = " & gintInSiire
         mstrSQL_Where &= "   AND A.SEQ    = " & gintInSEQ
-
+        mstrSQL_Group = ""
+        mstrSQL_Order = ""
 
         mstrSQL = mstrSQL_Item & mstrSQL_From & mstrSQL_Where & mstrSQL_Group & mstrSQL_Order
 
@@ -534,7 +535,7 @@ Partial Public Class mFrmSK_DENP_DISP
         mstrSQL_Where &= "   AND A.SIIRE  = " & gintInSiire
         mstrSQL_Where &= "   AND A.SEQ    = " & gintInSEQ
 
-        mstrSQL_Group &= " GROUP BY A.S_DATE,A.TENPO,A.KUBN,A.SIIRE,A.DENP,A.SEQ,A.MGYO "
+        mstrSQL_Group = " GROUP BY A.S_DATE,A.TENPO,A.KUBN,A.SIIRE,A.DENP,A.SEQ,A.MGYO "
         ' Grid row N shows the Nth line in MGYO order, because rows are written by table index.
         mstrSQL_Order = " ORDER BY A.MGYO "
 

@@ -131,7 +131,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.COLONO =  B.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = H.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = H.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = H.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = H.CD(+) "
         End If
         If gintSizeNameType = 0 Then
@@ -140,7 +140,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.SIZENO =  C.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = I.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = I.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = I.CD(+) "
 
         End If
@@ -231,9 +231,7 @@ Partial Public Class mFrmSK_DENP_DISP
         mstrSQL_Where = " WHERE A.KAISYA = " & gintInKaisya
 
         mstrSQL_Where = mstrSQL_Where & "  AND A.DELDATE IN( 0,99999999 ) "
-        ' KUBN is fixed at 1 here. gintInKubn and gintInSiire take no part in picking SITZM lines;
-        ' only KAISYA, S_DATE, TENPO and SEQ do.
-        mstrSQL_Where = mstrSQL_Where & "  AND A.KUBN    = 1 "
+        mstrSQL_Where = mstrSQL_Where & "  AND A.KUBN    = " & gintInKubn
         mstrSQL_Where = mstrSQL_Where & "  AND A.BGYO    = 0 "
 
         '2011/02/28 SYOHNが0の場合はMAXの商品名をセットする フィリピンFIX前対応
@@ -265,7 +263,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.SIZENO = F.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = I.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = I.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = I.CD(+) "
         End If
 
@@ -275,13 +273,14 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.COLONO = G.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = H.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = H.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = H.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = H.CD(+) "
         End If
         '<--- V17.0 ADD
 
         mstrSQL_Where = mstrSQL_Where & "   AND A.S_DATE = " & gintInSdate
         mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO  = " & gintInTenpo
+        mstrSQL_Where = mstrSQL_Where & "   AND A.SIIRE  = " & gintInSiire
         mstrSQL_Where = mstrSQL_Where & "   AND A.SEQ    = " & gintInSEQ
 
         mstrSQL_Order = " ORDER BY A.GYO "
@@ -472,7 +471,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.SIZENO = F.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = I.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = I.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = I.CD(+) "
 
         End If
@@ -483,7 +482,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.COLONO = G.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = H.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = H.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = H.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = H.CD(+) "
         End If
         '<--- V17.0 ADD

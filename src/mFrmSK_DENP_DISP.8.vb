@@ -205,7 +205,7 @@ Partial Public Class mFrmSK_DENP_DISP
     Else
       'サイズ
       mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = I.KAISYA(+) "
-      mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = I.TENPO(+) "
+      mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
       mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = I.CD(+) "
 
     End If
@@ -217,7 +217,7 @@ Partial Public Class mFrmSK_DENP_DISP
     Else
       'のれんカラー
       mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = K.KAISYA(+) "
-      mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = K.TENPO(+) "
+      mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = K.TENPO(+) "
       mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = K.CD(+) "
     End If
 

@@ -772,6 +772,7 @@ Partial Public Class mFrmSK_DENP_DISP
             End If
 
             .ShowDialog()
+            .Dispose()
         End With
 
         frm = Nothing
@@ -857,6 +858,7 @@ Partial Public Class mFrmSK_DENP_DISP
                 .mdtbData = mdtbData_MEISAI
                 .ShowDialog()
             End If
+            .Dispose()
         End With
 
         frm = Nothing
@@ -880,6 +882,7 @@ Partial Public Class mFrmSK_DENP_DISP
                 .mdtbData = mdtbData_MEISAI
                 .ShowDialog()
             End If
+            .Dispose()
         End With
     End Sub
 End Class

@@ -225,9 +225,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   " & "AND A.SIZENO = F.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   " & "AND A.KAISYA = I.KAISYA(+) "
-            ' These new-type size joins, and the colour ones below, always join on the slip's
-            ' store, whatever gintSyohnTenpoLock says.
-            mstrSQL_Where = mstrSQL_Where & "   " & "AND A.TENPO = I.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   " & "AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   " & "AND A.JAN  = I.CD(+) "
         End If
         If gintColorNameType = 0 Then
@@ -236,7 +234,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   " & "AND A.COLONO = G.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   " & "AND A.KAISYA = H.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   " & "AND A.TENPO = H.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   " & "AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = H.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   " & "AND A.JAN  = H.CD(+) "
         End If
 
@@ -316,9 +314,10 @@ Partial Public Class mFrmSK_DENP_DISP
 
             mrsDENP(fip, "D5").Value = CStr(r.Item("KISETUNM"))
 
-            If gintInKubn = 3 Or gintInKubn = 4 Then
+            If (gintInKubn = 3 Or gintInKubn = 4) And CDec(r.Item("DKIN")) <> 0 Then
                 ' For slip kinds 3 and 4 the quantity shown is derived as cost total divided by
-                ' unit cost rather than taken from KOSU, e.g. DKEI 1500 / DKIN 300 shows 5.
+                ' unit cost rather than taken from KOSU, e.g. DKEI 1500 / DKIN 300 shows 5. A line
+                ' with no unit cost shows KOSU.
                 ' Convert.ToInt32 rounds a fraction to the nearest even whole number, so 2.5 shows
                 ' as 2.
                 mrsDENP(fip, "U5").Value = Format(System.Convert.ToInt32(CDec(r.Item("DKEI")) / CDec(r.Item("DKIN"))), "####,##0")

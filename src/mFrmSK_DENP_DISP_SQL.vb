@@ -145,9 +145,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.SIZENO = F.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = I.KAISYA(+) "
-            ' This size lookup always joins SYOHN on A.TENPO. gintSyohnTenpoLock does not affect
-            ' it, so it can read a different SYOHN row from the item name lookup on B.
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = I.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = I.CD(+) "
         End If
 
@@ -157,9 +155,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.COLONO = G.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = H.KAISYA(+) "
-            ' The colour lookup from SYOHN always uses A.TENPO, like the size lookup on I, and
-            ' gintSyohnTenpoLock does not apply.
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = H.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = H.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = H.CD(+) "
         End If
 
@@ -279,7 +275,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.SIZENO = F.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = I.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = I.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = I.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = I.CD(+) "
         End If
 
@@ -289,7 +285,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mstrSQL_Where = mstrSQL_Where & "   AND A.COLONO = G.SUB(+) "
         Else
             mstrSQL_Where = mstrSQL_Where & "   AND A.KAISYA = H.KAISYA(+) "
-            mstrSQL_Where = mstrSQL_Where & "   AND A.TENPO = H.TENPO(+) "
+            mstrSQL_Where = mstrSQL_Where & "   AND " & If(gintSyohnTenpoLock = 0, "A.TENPO", "0") & " = H.TENPO(+) "
             mstrSQL_Where = mstrSQL_Where & "   AND A.JAN  = H.CD(+) "
         End If
 

@@ -100,30 +100,29 @@ Partial Public Class SlipTests
         WriteSettings("1")
         Exec("UPDATE SNAME SET VALUE1 = 1 WHERE MAIN = 999 AND SUB IN (40, 49)")
         mfrm = ShowSlip()
-        Assert.AreEqual("1,200|2,400|赤|本部商品Ａ", RowText(mfrm.mrsDENP, 0, "D6", "D7", "D4", "D1"))
+        ' Under the store lock the item and its colour both come from store 0's product row.
+        Assert.AreEqual("1,200|2,400|本部赤|本部商品Ａ", RowText(mfrm.mrsDENP, 0, "D6", "D7", "D4", "D1"))
     End Sub
 
     <Test>
     Public Sub NoRows_MessageAndClose()
-        Dim strMsg As String = CloseModal(Sub() mfrm = ShowSlip("gintInDenpNo=34", "gintInKubn=1", "gintInSdate=20240402", "gintInDenp=9999"))
-        StringAssert.Contains("対象データは見つかりませんでした", strMsg)
-        Pump()
+        mfrm = ShowSlip("gintInDenpNo=34", "gintInKubn=1", "gintInSdate=20240402", "gintInDenp=9999")
+        StringAssert.Contains("対象データは見つかりませんでした", LastMessage)
         Assert.IsFalse(mfrm.Visible)
     End Sub
 
     <Test>
     Public Sub SettingsOrDatabaseUnavailable_MessageAndClose()
         File.Delete(IniPath)
-        Dim strMsg As String = CloseModal(Sub() mfrm = ShowSlip())
-        StringAssert.Contains("プログラム開始できませんでした", strMsg)
+        mfrm = ShowSlip()
+        StringAssert.Contains("プログラム開始できませんでした", LastMessage)
         Assert.IsFalse(mfrm.Visible)
 
         WriteSettings()
         File.WriteAllText(IniPath, File.ReadAllText(IniPath, Shift_JIS).Replace(DbPath, "/nonexistent/denp.db"), Shift_JIS)
         Dim bytSettings() As Byte = File.ReadAllBytes(IniPath)
-        strMsg = CloseModal(Sub() mfrm = ShowSlip())
-        StringAssert.Contains("データベースに接続できませんでした", strMsg)
-        Pump()
+        mfrm = ShowSlip()
+        StringAssert.Contains("データベースに接続できませんでした", LastMessage)
         Assert.IsFalse(mfrm.Visible)
         Assert.AreEqual(bytSettings, File.ReadAllBytes(IniPath))
     End Sub
@@ -149,7 +148,7 @@ Partial Public Class SlipTests
         Dim cnn As New OracleConnection With {.ConnectionString = "Data Source=" & DbPath}
         cnn.Open()
         mfrm = New mFrmSK_DENP_DISP With {.mcnnMate = cnn, .gobjCommDB = objCommDB}
-        mfrm.Show()
+        CloseModal(Sub() mfrm.Show())
         Pump()
         Assert.AreEqual(2, mfrm.mrsDENP.RowCount)
         mfrm.Close()

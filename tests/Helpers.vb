@@ -35,13 +35,16 @@ Public Module Helpers
         File.WriteAllText(IniPath, strXml, Shift_JIS)
     End Sub
 
+    ''' <summary>The text of the message box that the last ShowSlip closed, else Nothing.</summary>
+    Public LastMessage As String
+
     ''' <summary>Creates the form, sets its key fields as the start does (NAME=value), shows it.</summary>
     Public Function ShowSlip(ByVal ParamArray args() As String) As mFrmSK_DENP_DISP
         Dim frm As New mFrmSK_DENP_DISP
         For Each strArg As String In args
             CallByName(frm, Split(strArg, "=")(0), CallType.Let, Split(strArg, "=")(1))
         Next
-        frm.Show()
+        LastMessage = CloseModal(Sub() frm.Show())
         Pump()
         Return frm
     End Function

@@ -56,6 +56,9 @@ Public Class SlipTests
         Assert.AreEqual("発注（単品）|本店|仕入先Ａ", mfrm.txtKUBN.Text & "|" & mfrm.lblTenpo_Nm.Text & "|" & mfrm.lblCond1_Nm.Text)
         Assert.IsTrue(Orange(2, 14))
         Assert.IsFalse(Orange(0, 0))
+        mfrm.Close()
+        mfrm = ShowSlip("gintInDenpNo=33", "gintInKubn=2", "gintInSdate=20240401", "gintInDenp=3001")
+        Assert.AreEqual("1|返品（単品）", mfrm.mrsDENP.RowCount & "|" & mfrm.txtKUBN.Text)
     End Sub
 
     <Test>
@@ -99,7 +102,8 @@ Public Class SlipTests
     Public Sub Slip360_Kind3_QuantityFromCostTotal()
         mfrm = ShowSlip("gintInDenpNo=360", "gintInKubn=3", "gintInSdate=20240403", "gintInSEQ=2002")
         Assert.AreEqual("仕入値引", mfrm.txtKUBN.Text)
-        Assert.AreEqual("5|2", RowText(mfrm.mrsDENP, 0, "U5") & "|" & RowText(mfrm.mrsDENP, 1, "U5"))
+        ' A line without unit cost shows its own quantity.
+        Assert.AreEqual("5|2|1", RowText(mfrm.mrsDENP, 0, "U5") & "|" & RowText(mfrm.mrsDENP, 1, "U5") & "|" & RowText(mfrm.mrsDENP, 2, "U5"))
     End Sub
 
     <Test>
