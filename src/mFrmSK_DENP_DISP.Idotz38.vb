@@ -2,9 +2,7 @@ Imports System.Data.OleDb
 Imports System.Text
 Imports System.IO
 Imports System.Data.SqlClient
-Imports NObjCommonDB_clsOraDB.O2DB38
 Imports common
-Imports nsCommLib.CmnLib
 
 Partial Public Class mFrmSK_DENP_DISP
     Inherits System.Windows.Forms.Form

@@ -1,5 +1,4 @@
 Imports System.Windows.Forms
-Imports clsCommDB
 Imports Oracle.DataAccess.Client
 Imports GrapeCity.Win.MultiRow
 Partial Public Class mFrmSK_DENP_DISP

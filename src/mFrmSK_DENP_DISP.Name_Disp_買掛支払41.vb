@@ -1,17 +1,4 @@
 Imports GrapeCity.Win.MultiRow
-Imports cntFkeyPanel86.CntFp
-Imports clsCOMMDB.ClsCommDB
-Imports clsCOMMDB.ClsCommDB.ClsOraDB
-Imports clsTENPO.clsTENPO
-Imports clsTANTO.clsTANTO
-Imports clsSIIRE.clsSIIRE
-Imports clsKMF.clsKMF
-Imports clsBUMON.clsBUMON
-Imports clsSNAME.clsSNAME
-Imports clsSYSTM.clsSYSTM
-Imports frmMASTER_GET.ClsMASTERYMD
-Imports frmMASTER_GET.ClsMASTERYMD.ClsMASTER
-Imports clsHINBAN.clsHINBAN
 Partial Public Class mFrmSK_DENP_DISP
     Inherits Form
     '   *** 2020/02/07 Upd End ***

@@ -1,6 +1,5 @@
 Option Explicit On
 
-Imports FrmSK_DENP_DISP.clsDENP_DISP
 Imports FrmSK_DENP_DISP.clsTANTO
 Imports FrmSK_DENP_DISP.clsSIIRE
 Imports GrapeCity.Win.MultiRow

@@ -5,16 +5,6 @@ Imports GrapeCity.Win.MultiRow
 Imports System.Xml
 Imports System.Xml.Serialization
 Imports Oracle.DataAccess.Client
-Imports clsCommDB
-Imports clsTENPO
-Imports clsTANTO
-Imports clsSIIRE
-Imports clsKMF
-Imports clsBUMON
-Imports clsSNAME
-Imports clsSYSTM
-Imports frmMASTER_GET
-Imports clsHINBAN
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class mFrmSK_DENP_DISP

@@ -11,7 +11,6 @@ Imports FrmSK_DENP_DISP.clsSIIRE
 Imports FrmSK_DENP_DISP.clsSNAME
 Imports FrmSK_DENP_DISP.clsHINBAN
 Imports FrmSK_DENP_DISP.clsTENPO
-Imports clsCommDB
 Imports FrmSK_DENP_DISP.clsTANTO
 
 Partial Public Class mFrmSK_DENP_DISP
