@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports GrapeCity.Win.MultiRow
+Imports common
 
 Partial Public Class mFrmSK_DENP_DISP
     Inherits System.Windows.Forms.Form
@@ -82,7 +83,7 @@ Partial Public Class mFrmSK_DENP_DISP
         IntMaxRow = mdtbData.Rows.Count - 1
         With CntFP
             .mcntFPstrMsg = ""
-            .cntsubFP_Disp(5)
+            .cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
             .mcntFPintPbar(0) = IntMaxRow
             .mcntFPintPbar(1) = 0
         End With
@@ -183,7 +184,7 @@ Partial Public Class mFrmSK_DENP_DISP
         Me.mrsDENP.Visible = True
         Me.mrsDENP.Focus()
         CntFP.mcntFPintPbar(0) = 0
-        CntFP.cntsubFP_Disp(6)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
     End Sub
     Private Sub subHacyu33_Display_Head(ByVal Row As DataRow)
@@ -413,7 +414,7 @@ Partial Public Class mFrmSK_DENP_DISP
         IntMaxRow = mdtbData.Rows.Count - 1
         With CntFP
             .mcntFPstrMsg = ""
-            .cntsubFP_Disp(5)
+            .cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
             .mcntFPintPbar(0) = IntMaxRow
             .mcntFPintPbar(1) = 0
         End With
@@ -429,7 +430,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
             ' The progress bar is updated for each row, so it follows the loop position.
             CntFP.mcntFPintPbar(1) = IntRow
-            CntFP.cntsubFP_Disp(6)
+            CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
             dtbRow = mdtbData.Rows(IntRow)
             '最上行時
@@ -475,7 +476,7 @@ Partial Public Class mFrmSK_DENP_DISP
         ' The progress maximum is reset after the grid is shown, so the bar is cleared for the
         ' next action.
         CntFP.mcntFPintPbar(0) = 0
-        CntFP.cntsubFP_Disp(6)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
     End Sub
 End Class

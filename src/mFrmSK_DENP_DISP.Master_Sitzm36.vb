@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 Imports Oracle.DataAccess.Client
 Imports GrapeCity.Win.MultiRow
+Imports common
 Partial Public Class mFrmSK_DENP_DISP
     Inherits System.Windows.Forms.Form
 
@@ -568,7 +569,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
         '   PM 20140407
         CntFP.mcntFPstrMsg = ""
-        CntFP.cntsubFP_Disp(5)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
 
         ''   　プログレスバーの表示
         CntFP.mcntFPintPbar(0) = intMAXCnt
@@ -597,7 +598,7 @@ Partial Public Class mFrmSK_DENP_DISP
         For intDATECnt = 0 To intMAXCnt
 
             CntFP.mcntFPintPbar(1) = intDATECnt
-            CntFP.cntsubFP_Disp(6)
+            CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
             ''   　仕入先ごとの処理
             dataRow = mdtbData.Rows.Item(intDATECnt)
@@ -691,7 +692,7 @@ Partial Public Class mFrmSK_DENP_DISP
         ''   　プログレスバーの非表示
 
         CntFP.mcntFPintPbar(0) = 0
-        CntFP.cntsubFP_Disp(6)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
     End Sub
 

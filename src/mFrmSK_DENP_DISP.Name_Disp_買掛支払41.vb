@@ -1,4 +1,5 @@
 Imports GrapeCity.Win.MultiRow
+Imports common
 Partial Public Class mFrmSK_DENP_DISP
     Inherits Form
     '   *** 2020/02/07 Upd End ***
@@ -599,7 +600,7 @@ Partial Public Class mFrmSK_DENP_DISP
         Dim intMax As Integer = mdtbData.Rows.Count - 1
 
         CntFP.mcntFPstrMsg = ""
-        CntFP.cntsubFP_Disp(5)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
         ' The progress bar maximum is the last row index, and the current value follows i through
         ' the loop.
         CntFP.mcntFPintPbar(0) = intMax
@@ -616,7 +617,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
         For i = 0 To intMax
             CntFP.mcntFPintPbar(1) = i
-            CntFP.cntsubFP_Disp(6)
+            CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
             Dim Row As DataRow = mdtbData.Rows(i)
 
@@ -651,7 +652,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
         ' The maximum is set back to 0 once the list is filled.
         CntFP.mcntFPintPbar(0) = 0
-        CntFP.cntsubFP_Disp(6)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
     End Sub
 
     '買掛支払 ヘッダー表示

@@ -1,4 +1,5 @@
 Imports System.Text
+Imports common
 
 Partial Public Class mFrmSK_DENP_DISP
     Inherits System.Windows.Forms.Form
@@ -465,7 +466,7 @@ Partial Public Class mFrmSK_DENP_DISP
             ' The status text is message 44, a space, the row count and then message 46. The
             ' format "######0" has no digit grouping, so 1234 rows appear as "1234".
             CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " " & Format(mdtbData.Rows.Count, "######0") & gobjCommDB.mstrMsg_2
-            CntFP.cntsubFP_Disp(5)
+            CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
             Return (True)
         End If
     End Function

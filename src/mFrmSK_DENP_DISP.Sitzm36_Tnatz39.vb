@@ -3,6 +3,7 @@ Option Explicit On
 Imports FrmSK_DENP_DISP.clsTANTO
 Imports FrmSK_DENP_DISP.clsSIIRE
 Imports GrapeCity.Win.MultiRow
+Imports common
 Partial Public Class mFrmSK_DENP_DISP
     Inherits System.Windows.Forms.Form
 
@@ -301,7 +302,7 @@ Partial Public Class mFrmSK_DENP_DISP
         ' With no rows intY is -1, the loop is skipped and the grid ends with RowCount 0.
         intY = mdtbData.Rows.Count - 1
         CntFP.mcntFPstrMsg = ""
-        CntFP.cntsubFP_Disp(5)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
         ' The progress maximum is the last row index, and each pass sets the current index before
         ' the redraw.
         CntFP.mcntFPintPbar(0) = intY
@@ -317,7 +318,7 @@ Partial Public Class mFrmSK_DENP_DISP
         mrsDENP.RowCount = mdtbData.Rows.Count
         For lngMsectionCnt = 0 To intY
             CntFP.mcntFPintPbar(1) = lngMsectionCnt
-            CntFP.cntsubFP_Disp(6)
+            CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
             drWk = mdtbData.Rows(lngMsectionCnt)
             ' Lines kept with DELDATE 99999999 are drawn in orange across cells 0 to 14, so the
             ' row template needs at least 15 cells.
@@ -367,7 +368,7 @@ Partial Public Class mFrmSK_DENP_DISP
         mrsDENP.Visible = True
         mrsDENP.Focus()
         CntFP.mcntFPintPbar(0) = 0
-        CntFP.cntsubFP_Disp(6)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
     End Sub
     ''' <summary>
@@ -510,7 +511,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
         intY = mdtbData.Rows.Count - 1
         CntFP.mcntFPstrMsg = ""
-        CntFP.cntsubFP_Disp(5)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
         CntFP.mcntFPintPbar(0) = intY
         CntFP.mcntFPintPbar(1) = 0
         lblErrAll.Visible = True
@@ -522,7 +523,7 @@ Partial Public Class mFrmSK_DENP_DISP
         mrsDENP.RowCount = mdtbData.Rows.Count
         For lngMsectionCnt = 0 To intY
             CntFP.mcntFPintPbar(1) = lngMsectionCnt
-            CntFP.cntsubFP_Disp(6)
+            CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
             drWk = mdtbData.Rows(lngMsectionCnt)
 
             'ヘッダーレイアウトのフィックス
@@ -573,7 +574,7 @@ Partial Public Class mFrmSK_DENP_DISP
         mrsDENP.Visible = True
         mrsDENP.Focus()
         CntFP.mcntFPintPbar(0) = 0
-        CntFP.cntsubFP_Disp(6)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
     End Sub
 End Class

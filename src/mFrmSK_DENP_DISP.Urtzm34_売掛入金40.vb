@@ -1,6 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports GrapeCity.Win.MultiRow
+Imports common
 
 Partial Public Class mFrmSK_DENP_DISP
   Inherits System.Windows.Forms.Form
@@ -297,7 +298,7 @@ Partial Public Class mFrmSK_DENP_DISP
     ' refreshed.
     intMLpp = mdtbData.Rows.Count - 1
 
-    CntFP.cntsubFP_Disp(5)
+    CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
 
     CntFP.mcntFPintPbar(0) = intMLpp
     CntFP.mcntFPintPbar(1) = 0
@@ -313,7 +314,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
     For intCntGYO = 0 To intMLpp
       CntFP.mcntFPintPbar(1) = intCntGYO
-      CntFP.cntsubFP_Disp(6)
+      CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
       Row = mdtbData.Rows(intCntGYO)
 
@@ -359,7 +360,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
     CntFP.mcntFPintPbar(0) = 0
     ' With the maximum set back to 0, this call clears the progress display.
-    CntFP.cntsubFP_Disp(6)
+    CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
     'ファンクション表示
     Fkey(C_検索) = True
@@ -510,7 +511,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
     intMLpp = mdtbData.Rows.Count - 1
 
-    CntFP.cntsubFP_Disp(5)
+    CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
 
     CntFP.mcntFPintPbar(0) = intMLpp
     CntFP.mcntFPintPbar(1) = 0
@@ -525,7 +526,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
     For intCntGYO = 0 To intMLpp
       CntFP.mcntFPintPbar(1) = intCntGYO
-      CntFP.cntsubFP_Disp(6)
+      CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
       Row = mdtbData.Rows(intCntGYO)
 
@@ -573,7 +574,7 @@ Partial Public Class mFrmSK_DENP_DISP
     mrsDENP.Focus()
 
     CntFP.mcntFPintPbar(0) = 0
-    CntFP.cntsubFP_Disp(6)
+    CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
   End Sub
 

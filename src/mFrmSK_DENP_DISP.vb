@@ -5,6 +5,7 @@ Imports GrapeCity.Win.MultiRow
 Imports System.Xml
 Imports System.Xml.Serialization
 Imports Oracle.DataAccess.Client
+Imports common
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class mFrmSK_DENP_DISP
@@ -257,7 +258,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
         ' The progress bar runs from 0 up to mx, the last row index.
         CntFP.mcntFPstrMsg = ""
-        CntFP.cntsubFP_Disp(5)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
         CntFP.mcntFPintPbar(0) = mx
         CntFP.mcntFPintPbar(1) = 0
 
@@ -273,7 +274,7 @@ Partial Public Class mFrmSK_DENP_DISP
         For fip = 0 To mx
 
             CntFP.mcntFPintPbar(1) = fip
-            CntFP.cntsubFP_Disp(6)
+            CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
             r = mdtbData.Rows(fip)
 
@@ -332,7 +333,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
         ' The progress bar is reset to zero after the fill.
         CntFP.mcntFPintPbar(0) = 0
-        CntFP.cntsubFP_Disp(6)
+        CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
 
     End Sub

@@ -58,9 +58,9 @@ Namespace cntFkeyPanel86
                         mbtnKey(i).BackColor = mcntFPcolBColor(i)
                         mbtnKey(i).ForeColor = mcntFPcolFColor(i)
                     Next
-                Case 5
+                Case common.COM_FkeyPnal_No.Pnal_BaseDataDispOnly
                     mlblMsg.Text = mcntFPstrMsg
-                Case 6
+                Case common.COM_FkeyPnal_No.Pnal_BaseProgress
                     mpgbBar.Visible = mcntFPintPbar(0) > 0
                     If mpgbBar.Visible Then
                         mpgbBar.Maximum = mcntFPintPbar(0)
