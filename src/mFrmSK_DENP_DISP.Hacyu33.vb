@@ -73,8 +73,8 @@ Partial Public Class mFrmSK_DENP_DISP
         Dim dtbRow As DataRow
         Dim IntColor As Integer
         Dim IntRow As Integer
-        Dim strMAKER_NM As String
-        Dim intBUMONNM As String
+        Dim strHINBAN_NM As String
+        Dim strBUMONNM As String
 
 
         Dim IntMaxRow As Integer
@@ -121,22 +121,22 @@ Partial Public Class mFrmSK_DENP_DISP
             With gobjHINBAN
                 ' Cleared for each row, so a failed product lookup leaves D1 blank instead of
                 ' keeping the previous row's name.
-                strMAKER_NM = ""
+                strHINBAN_NM = ""
                 .mintKAISYA = gintInKaisya
                 .mintMAKER = CInt(dtbRow.Item("MAKER"))
                 .mstrHINBAN = CStr(dtbRow.Item("HINBAN"))
                 If .Fnc品番_Check = True Then
-                    strMAKER_NM = .mstrHINBAN_NM
+                    strHINBAN_NM = .mstrHINBAN_NM
                 End If
             End With
             With gobjBumon
                 ' The code prefix stays even when the department lookup fails, e.g. BUMON 12 shows
                 ' "12:" alone, or "12:" followed by the name.
-                intBUMONNM = Format(CInt(dtbRow.Item("BUMON")), "#0") & ":"
+                strBUMONNM = Format(CInt(dtbRow.Item("BUMON")), "#0") & ":"
                 .mintKaisya = gintInKaisya
                 .mintCd = CInt(dtbRow.Item("BUMON"))
                 If .fncBumon_Check() = True Then
-                    intBUMONNM = intBUMONNM & .mstrBumon_Name
+                    strBUMONNM = strBUMONNM & .mstrBumon_Name
                 End If
             End With
             Dim decSOUKEI As Decimal
@@ -148,7 +148,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
             With dtbRow
                 Me.mrsDENP(IntRow, "U1").Value = CStr(.Item("HINBAN"))
-                Me.mrsDENP(IntRow, "U2").Value = intBUMONNM
+                Me.mrsDENP(IntRow, "U2").Value = strBUMONNM
                 ' An eight-digit number is split by the format mask, e.g. 12345678 becomes
                 ' "1234/56/78".
                 Me.mrsDENP(IntRow, "U3").Value = Format(CInt(.Item("NDATE1")), "0000/00/00")
@@ -162,7 +162,7 @@ Partial Public Class mFrmSK_DENP_DISP
                     Me.mrsDENP(IntRow, "U8").Value = Format(CInt(.Item("SIDATE")), "0000/00/00")
                 End If
 
-                Me.mrsDENP(IntRow, "D1").Value = strMAKER_NM
+                Me.mrsDENP(IntRow, "D1").Value = strHINBAN_NM
                 Me.mrsDENP(IntRow, "D3").Value = Format(CInt(.Item("NDATE")), "0000/00/00")
                 Me.mrsDENP(IntRow, "D7").Value = "発注明細"
 
@@ -404,7 +404,7 @@ Partial Public Class mFrmSK_DENP_DISP
     ''' Only fully marked rows (DELDATE 99999999) are highlighted here; there is no partly-marked
     ''' case because rows are not grouped.
     ''' </summary>
-    Private Sub subHacyu33_Nomal_Display()
+    Private Sub subHacyu33_Normal_Display()
 
         Dim IntColor As Integer
         Dim IntRow As Integer

@@ -13,7 +13,7 @@ Partial Public Class mFrmSK_DENP_DISP
     ''' Writes the last-used worker, worker level and CSV output path back to the settings, then
     ''' ends common processing. The connection is closed only when this form opened it.
     ''' </summary>
-    Private Sub mFrmDEBP_GET_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub mfrm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
 
         'INIファイルリライト

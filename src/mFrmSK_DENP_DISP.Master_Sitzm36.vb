@@ -325,7 +325,7 @@ Partial Public Class mFrmSK_DENP_DISP
     ''' Runs mstrSQL into mdtbData. Returns False after logging when execution or loading fails.
     ''' </summary>
     Private Function FncSQL_DataTable_EXEC(ByVal mstrSQL As String) As Boolean
-        Dim blnOraReader As OracleDataReader = Nothing
+        Dim objOraReader As OracleDataReader = Nothing
 
         FncSQL_DataTable_EXEC = True
         ' The table is cleared before the query, so on failure the previous rows are gone.
@@ -337,10 +337,10 @@ Partial Public Class mFrmSK_DENP_DISP
                 .Connection = mcnnMate
             End With
 
-            blnOraReader = mcmdMate.ExecuteReader()
+            objOraReader = mcmdMate.ExecuteReader()
             ' OverwriteChanges replaces current and original values of rows with a matching key
             ' and leaves them Unchanged.
-            mdtbData.Load(blnOraReader, LoadOption.OverwriteChanges)
+            mdtbData.Load(objOraReader, LoadOption.OverwriteChanges)
 
         Catch ex As Exception
             gobjCommDB.psbログ出力ERR(mstrPGMID, mstrSQL, Nothing)
@@ -348,16 +348,16 @@ Partial Public Class mFrmSK_DENP_DISP
         End Try
 
         ' The reader is closed after the Try, whether or not an exception was caught.
-        If blnOraReader Is Nothing Then
+        If objOraReader Is Nothing Then
         Else
-            blnOraReader.Close()
+            objOraReader.Close()
         End If
 
         Return FncSQL_DataTable_EXEC
 
     End Function
     Private Function FncSQL_DataTable_EXEC_MEISAI(ByVal mstrSQL As String) As Boolean
-        Dim blnOraReader As OracleDataReader = Nothing
+        Dim objOraReader As OracleDataReader = Nothing
 
         FncSQL_DataTable_EXEC_MEISAI = True
         mdtbData_MEISAI.Clear()
@@ -368,24 +368,24 @@ Partial Public Class mFrmSK_DENP_DISP
                 .Connection = mcnnMate
             End With
 
-            blnOraReader = mcmdMate.ExecuteReader()
-            mdtbData_MEISAI.Load(blnOraReader, LoadOption.OverwriteChanges)
+            objOraReader = mcmdMate.ExecuteReader()
+            mdtbData_MEISAI.Load(objOraReader, LoadOption.OverwriteChanges)
 
         Catch ex As Exception
             gobjCommDB.psbログ出力ERR(mstrPGMID, mstrSQL, Nothing)
             FncSQL_DataTable_EXEC_MEISAI = False
         End Try
 
-        If blnOraReader Is Nothing Then
+        If objOraReader Is Nothing Then
         Else
-            blnOraReader.Close()
+            objOraReader.Close()
         End If
 
         Return FncSQL_DataTable_EXEC_MEISAI
 
     End Function
     Private Function FncSQL_DataTable_EXEC_SITZT(ByVal mstrSQL As String) As Boolean
-        Dim blnOraReader As OracleDataReader = Nothing
+        Dim objOraReader As OracleDataReader = Nothing
 
         FncSQL_DataTable_EXEC_SITZT = True
         mdtbData_SITZT.Clear()
@@ -396,24 +396,24 @@ Partial Public Class mFrmSK_DENP_DISP
                 .Connection = mcnnMate
             End With
 
-            blnOraReader = mcmdMate.ExecuteReader()
-            mdtbData_SITZT.Load(blnOraReader, LoadOption.OverwriteChanges)
+            objOraReader = mcmdMate.ExecuteReader()
+            mdtbData_SITZT.Load(objOraReader, LoadOption.OverwriteChanges)
 
         Catch ex As Exception
             gobjCommDB.psbログ出力ERR(mstrPGMID, mstrSQL, Nothing)
             FncSQL_DataTable_EXEC_SITZT = False
         End Try
 
-        If blnOraReader Is Nothing Then
+        If objOraReader Is Nothing Then
         Else
-            blnOraReader.Close()
+            objOraReader.Close()
         End If
 
         Return FncSQL_DataTable_EXEC_SITZT
     End Function
 
     Private Function FncSQL_DataTable_EXEC_Tender(ByVal mstrSQL As String) As Boolean
-        Dim blnOraReader As OracleDataReader = Nothing
+        Dim objOraReader As OracleDataReader = Nothing
 
         FncSQL_DataTable_EXEC_Tender = True
         mdtbData.Clear()
@@ -424,20 +424,20 @@ Partial Public Class mFrmSK_DENP_DISP
                 .Connection = mcnnMate
             End With
 
-            blnOraReader = mcmdMate.ExecuteReader()
+            objOraReader = mcmdMate.ExecuteReader()
             ' mdtbtender is cleared only after ExecuteReader succeeds, so a failed execute leaves
             ' its previous rows in place.
             mdtbtender.Clear()
-            mdtbtender.Load(blnOraReader, LoadOption.OverwriteChanges)
+            mdtbtender.Load(objOraReader, LoadOption.OverwriteChanges)
 
         Catch ex As Exception
             gobjCommDB.psbログ出力ERR(mstrPGMID, mstrSQL, Nothing)
             FncSQL_DataTable_EXEC_Tender = False
         End Try
 
-        If blnOraReader Is Nothing Then
+        If objOraReader Is Nothing Then
         Else
-            blnOraReader.Close()
+            objOraReader.Close()
         End If
 
         Return FncSQL_DataTable_EXEC_Tender
@@ -555,7 +555,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
         Dim intLOOP As Integer
 
-        Dim strNCODE As String
+        Dim strHINBAN_NM As String
 
         Dim dataRow As DataRow
 
@@ -633,13 +633,13 @@ Partial Public Class mFrmSK_DENP_DISP
             End If
 
             '   品番SQL取得　2020/05/07
-            strNCODE = ""
+            strHINBAN_NM = ""
             With gobjHINBAN
                 .mintKAISYA = gintInKaisya
                 .mintMAKER = CInt(dataRow.Item("MAKER"))
                 .mstrHINBAN = CStr(dataRow.Item("HINBAN"))
                 If .Fnc品番_Check Then
-                    strNCODE = .mstrHINBAN_NM
+                    strHINBAN_NM = .mstrHINBAN_NM
                 End If
             End With
 
@@ -666,7 +666,7 @@ Partial Public Class mFrmSK_DENP_DISP
             mrsDENP(intDATECnt, "U7").Value = Format(CInt(dataRow.Item("KOSU")), "#,##0")
             'PM 2014/02/06
             mrsDENP(intDATECnt, "U8").Value = Format(CInt(dataRow.Item("HSDATE")), "0000/00/00")
-            mrsDENP(intDATECnt, "D1").Value = strNCODE
+            mrsDENP(intDATECnt, "D1").Value = strHINBAN_NM
             mrsDENP(intDATECnt, "D3").Value = Format(CInt(dataRow.Item("NDATE")), "0000/00/00")
             mrsDENP(intDATECnt, "D7").Value = "仕入明細"
             mrsDENP(intDATECnt, "D8").Value = Format(CInt(dataRow.Item("HDENP")), "#0")

@@ -401,7 +401,7 @@ Partial Public Class mFrmSK_DENP_DISP
     End Sub
 
     '発注36下代価格表示
-    Private Sub subsitzm36_01_Name_Disp()
+    Private Sub subSitzm36_01_Name_Disp()
         Dim Template As New Template_FrmSK_DENP_DISP
         '   *** 2020/06/30 Upd Start ***
         Dim i As Integer

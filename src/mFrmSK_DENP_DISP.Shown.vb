@@ -289,7 +289,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
                     Case 2, 3, 4, 12
                         '--- タイトル等表示
-                        subsitzm36_01_Name_Disp()
+                        subSitzm36_01_Name_Disp()
                         subSitzm36_Make_SQL_T()
                         FncSQL_DataTable_EXEC_SITZT(mstrSQL)
                         subSitzm36_01_Make_SQL()
@@ -405,7 +405,7 @@ Partial Public Class mFrmSK_DENP_DISP
                         subHacyu33_Display()
                     Case 33
                         '--- タイトル等表示
-                        subHacyu33_Nomal_Display()
+                        subHacyu33_Normal_Display()
                     Case 34
                         subUrtzm34_Display()
                     Case 360
@@ -505,7 +505,7 @@ Partial Public Class mFrmSK_DENP_DISP
 #Region "フッダ制御処理"
     Private Sub CntFP_cntFkey_Down(ByVal e As System.Int32) Handles CntFP.cntFkey_Down
 
-        Dim objMSG As mFrmSK_TENDER_Disp
+        Dim frm As mFrmSK_TENDER_Disp
 
         ' e is the function key number, 1 to 24. Only 1 and 11 do anything.
         Select Case e
@@ -520,9 +520,9 @@ Partial Public Class mFrmSK_DENP_DISP
             Case 11      '取引
                 ' A new modal dialog is created on every F11 press. Focus returns to key 1 after
                 ' it closes.
-                objMSG = New mFrmSK_TENDER_Disp        'フォームの新規作成
+                frm = New mFrmSK_TENDER_Disp        'フォームの新規作成
 
-                With objMSG
+                With frm
                     .mstrTender = Me.mstrTender
                     ' DataTable is a reference type, so the dialog gets the same table object as
                     ' this form, not a copy.
@@ -531,7 +531,7 @@ Partial Public Class mFrmSK_DENP_DISP
                     .Dispose()
                 End With
 
-                objMSG = Nothing
+                frm = Nothing
                 CntFP.cntsubFP_Focus(1)
             Case 12      '選択
 

@@ -294,7 +294,7 @@ Partial Public Class mFrmSK_DENP_DISP
     ''' DKIN and DELDATE.
     ''' </summary>
     Private Sub subSitzm36_Normal_Display()
-        Dim lngMsectionCnt As Integer
+        Dim intRow As Integer
         Dim intY As Integer
         Dim intL As Integer
         Dim drWk As DataRow
@@ -316,50 +316,50 @@ Partial Public Class mFrmSK_DENP_DISP
 
 
         mrsDENP.RowCount = mdtbData.Rows.Count
-        For lngMsectionCnt = 0 To intY
-            CntFP.mcntFPintPbar(1) = lngMsectionCnt
+        For intRow = 0 To intY
+            CntFP.mcntFPintPbar(1) = intRow
             CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
-            drWk = mdtbData.Rows(lngMsectionCnt)
+            drWk = mdtbData.Rows(intRow)
             ' Lines kept with DELDATE 99999999 are drawn in orange across cells 0 to 14, so the
             ' row template needs at least 15 cells.
             If CInt(drWk("DELDATE")) = 99999999 Then
                 For intL = 0 To 14
-                    mrsDENP.Rows(lngMsectionCnt).Cells(intL).Style.GradientStyle = GradientStyle.Horizontal
-                    mrsDENP.Rows(lngMsectionCnt).Cells(intL).Style.BackColor = Color.Orange
+                    mrsDENP.Rows(intRow).Cells(intL).Style.GradientStyle = GradientStyle.Horizontal
+                    mrsDENP.Rows(intRow).Cells(intL).Style.BackColor = Color.Orange
                 Next
             End If
             ' '' '----- 1段目
-            mrsDENP(lngMsectionCnt, "U1").Value = Format(CLng(drWk("JAN")), "#############0")
-            mrsDENP(lngMsectionCnt, "D1").Value = CStr(drWk("JANNM"))
+            mrsDENP(intRow, "U1").Value = Format(CLng(drWk("JAN")), "#############0")
+            mrsDENP(intRow, "D1").Value = CStr(drWk("JANNM"))
 
             ' '' ''----- 2段目
-            mrsDENP(lngMsectionCnt, "U2").Value = CStr(drWk("MAKERNM"))
-            mrsDENP(lngMsectionCnt, "D2").Value = CStr(drWk("HINBAN"))
+            mrsDENP(intRow, "U2").Value = CStr(drWk("MAKERNM"))
+            mrsDENP(intRow, "D2").Value = CStr(drWk("HINBAN"))
 
             ' '' ''----- 3段目
-            mrsDENP(lngMsectionCnt, "U3").Value = CStr(drWk("BUMONNM"))
-            mrsDENP(lngMsectionCnt, "D3").Value = ""
+            mrsDENP(intRow, "U3").Value = CStr(drWk("BUMONNM"))
+            mrsDENP(intRow, "D3").Value = ""
 
             ' '' ''----- 4段目
-            mrsDENP(lngMsectionCnt, "U4").Value = CStr(drWk("SIZENM"))
-            mrsDENP(lngMsectionCnt, "D4").Value = CStr(drWk("COLONM"))
+            mrsDENP(intRow, "U4").Value = CStr(drWk("SIZENM"))
+            mrsDENP(intRow, "D4").Value = CStr(drWk("COLONM"))
 
             ' '' ''----- 5段目
-            mrsDENP(lngMsectionCnt, "D5").Value = CStr(drWk("KISETUNM"))
+            mrsDENP(intRow, "D5").Value = CStr(drWk("KISETUNM"))
             ' "####,##0" groups thousands, so 1234567 shows as "1,234,567". CInt throws
             ' OverflowException above 2147483647.
-            mrsDENP(lngMsectionCnt, "U5").Value = Format(CInt(drWk("KOSU")), "####,##0")
+            mrsDENP(intRow, "U5").Value = Format(CInt(drWk("KOSU")), "####,##0")
 
 
             ' '' ''----- 6段目
-            mrsDENP(lngMsectionCnt, "U6").Value = Format(CInt(drWk("UKIN")), "####,##0")
+            mrsDENP(intRow, "U6").Value = Format(CInt(drWk("UKIN")), "####,##0")
             ' '' ''----- 7段目
-            mrsDENP(lngMsectionCnt, "U7").Value = Format(CInt(drWk("UKEI")), "####,###,##0")
+            mrsDENP(intRow, "U7").Value = Format(CInt(drWk("UKEI")), "####,###,##0")
             ' D6 and D7 are written only when gintIni下代表示 is 1; otherwise they keep what the
             ' template holds.
             If gintIni下代表示 = 1 Then
-                mrsDENP(lngMsectionCnt, "D6").Value = Format(CInt(drWk("DKIN")), "####,##0")
-                mrsDENP(lngMsectionCnt, "D7").Value = Format(CInt(drWk("DKEI")), "####,###,##0")
+                mrsDENP(intRow, "D6").Value = Format(CInt(drWk("DKIN")), "####,##0")
+                mrsDENP(intRow, "D7").Value = Format(CInt(drWk("DKEI")), "####,###,##0")
             End If
 
         Next
@@ -504,7 +504,7 @@ Partial Public Class mFrmSK_DENP_DISP
     ''' DELDATE.
     ''' </summary>
     Private Sub subTnatz39_Display()
-        Dim lngMsectionCnt As Integer
+        Dim intRow As Integer
         Dim intY As Integer
         Dim intL As Integer
         Dim drWk As DataRow
@@ -521,13 +521,13 @@ Partial Public Class mFrmSK_DENP_DISP
         mrsDENP.Visible = False
 
         mrsDENP.RowCount = mdtbData.Rows.Count
-        For lngMsectionCnt = 0 To intY
-            CntFP.mcntFPintPbar(1) = lngMsectionCnt
+        For intRow = 0 To intY
+            CntFP.mcntFPintPbar(1) = intRow
             CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
-            drWk = mdtbData.Rows(lngMsectionCnt)
+            drWk = mdtbData.Rows(intRow)
 
             'ヘッダーレイアウトのフィックス
-            If lngMsectionCnt = 0 Then
+            If intRow = 0 Then
                 subTnatz39_Display_Head(drWk)  'メモリー内のデータからヘッダーセット()
             End If
 
@@ -535,37 +535,37 @@ Partial Public Class mFrmSK_DENP_DISP
             If CInt(drWk("TNAERR")) > 0 Then
 
                 For intL = 0 To 14
-                    mrsDENP.Rows(lngMsectionCnt).Cells(intL).Style.GradientStyle = GradientStyle.Horizontal
-                    mrsDENP.Rows(lngMsectionCnt).Cells(intL).Style.BackColor = Color.Orange
+                    mrsDENP.Rows(intRow).Cells(intL).Style.GradientStyle = GradientStyle.Horizontal
+                    mrsDENP.Rows(intRow).Cells(intL).Style.BackColor = Color.Orange
                 Next
             End If
             ' '' '----- 1段目
-            mrsDENP(lngMsectionCnt, "U1").Value = Format(CLng(drWk("JAN")), "#############0")
-            mrsDENP(lngMsectionCnt, "D1").Value = CStr(drWk("JANNM"))
+            mrsDENP(intRow, "U1").Value = Format(CLng(drWk("JAN")), "#############0")
+            mrsDENP(intRow, "D1").Value = CStr(drWk("JANNM"))
 
             ' '' ''----- 2段目
-            mrsDENP(lngMsectionCnt, "U2").Value = CStr(drWk("MAKERNM"))
-            mrsDENP(lngMsectionCnt, "D2").Value = CStr(drWk("HINBAN"))
+            mrsDENP(intRow, "U2").Value = CStr(drWk("MAKERNM"))
+            mrsDENP(intRow, "D2").Value = CStr(drWk("HINBAN"))
 
             ' '' ''----- 3段目
-            mrsDENP(lngMsectionCnt, "U3").Value = CStr(drWk("BUMONNM"))
-            mrsDENP(lngMsectionCnt, "D3").Value = Fnc39TNAERR_To_Name(CInt(drWk("TNAERR")))
+            mrsDENP(intRow, "U3").Value = CStr(drWk("BUMONNM"))
+            mrsDENP(intRow, "D3").Value = Fnc39TNAERR_To_Name(CInt(drWk("TNAERR")))
 
             ' '' ''----- 4段目
-            mrsDENP(lngMsectionCnt, "U4").Value = CStr(drWk("SIZENM"))
-            mrsDENP(lngMsectionCnt, "D4").Value = CStr(drWk("COLONM"))
+            mrsDENP(intRow, "U4").Value = CStr(drWk("SIZENM"))
+            mrsDENP(intRow, "D4").Value = CStr(drWk("COLONM"))
 
             ' '' ''----- 5段目
-            mrsDENP(lngMsectionCnt, "U5").Value = CStr(drWk("KISETUNM"))
-            mrsDENP(lngMsectionCnt, "D5").Value = Format(CInt(drWk("KOSU")), "####,##0")
+            mrsDENP(intRow, "U5").Value = CStr(drWk("KISETUNM"))
+            mrsDENP(intRow, "D5").Value = Format(CInt(drWk("KOSU")), "####,##0")
 
             ' '' ''----- 6段目
-            mrsDENP(lngMsectionCnt, "D6").Value = Format(CInt(drWk("UKIN")), "####,##0")
+            mrsDENP(intRow, "D6").Value = Format(CInt(drWk("UKIN")), "####,##0")
             ' '' ''----- 7段目
-            mrsDENP(lngMsectionCnt, "D7").Value = Format(CInt(drWk("UKEI")), "####,###,##0")
+            mrsDENP(intRow, "D7").Value = Format(CInt(drWk("UKEI")), "####,###,##0")
             If gintIni下代表示 = 1 Then
-                mrsDENP(lngMsectionCnt, "U6").Value = Format(CInt(drWk("DKIN")), "####,##0")
-                mrsDENP(lngMsectionCnt, "U7").Value = Format(CInt(drWk("DKEI")), "####,###,##0")
+                mrsDENP(intRow, "U6").Value = Format(CInt(drWk("DKIN")), "####,##0")
+                mrsDENP(intRow, "U7").Value = Format(CInt(drWk("DKEI")), "####,###,##0")
             End If
 
         Next

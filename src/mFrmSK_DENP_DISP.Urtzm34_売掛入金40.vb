@@ -369,7 +369,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
   Private Sub subUrtzm34_Display_Head(ByVal Row As DataRow)
 
-    txtKUBN.Text = Fnc35KUBN_To_Name(Row("KUBN"))
+    txtKUBN.Text = Fnc34KUBN_To_Name(Row("KUBN"))
     txtTenpo.Text = Format(CInt(Row("TENPO")), "###0")
     lblTenpo_Nm.Text = fncTENPO_Get(Row("TENPO"))
     txtCond1.Text = Format(CLng(Row("KYAKU")), "############0")
@@ -411,7 +411,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
   End Sub
 
-  Private Function Fnc35KUBN_To_Name(ByVal intKubn As Integer) As String
+  Private Function Fnc34KUBN_To_Name(ByVal intKubn As Integer) As String
     Dim strRetMei As String
 
     strRetMei = " "
@@ -427,7 +427,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
     End Select
 
-    Fnc35KUBN_To_Name = strRetMei
+    Fnc34KUBN_To_Name = strRetMei
 
   End Function
 

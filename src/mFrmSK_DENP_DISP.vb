@@ -248,82 +248,82 @@ Partial Public Class mFrmSK_DENP_DISP
 
     Private Sub subSitzm36_01_Display()
 
-        Dim r As System.Data.DataRow
-        Dim fip As Integer
-        Dim frp As Integer
-        Dim mx As Integer
-        ' With an empty result mx is -1, so the loop never runs and the grid is left with zero
+        Dim Row As DataRow
+        Dim intY As Integer
+        Dim intL As Integer
+        Dim intMAX As Integer
+        ' With an empty result intMAX is -1, so the loop never runs and the grid is left with zero
         ' rows.
-        mx = mdtbData.Rows.Count() - 1
+        intMAX = mdtbData.Rows.Count() - 1
 
-        ' The progress bar runs from 0 up to mx, the last row index.
+        ' The progress bar runs from 0 up to intMAX, the last row index.
         CntFP.mcntFPstrMsg = ""
         CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseDataDispOnly)
-        CntFP.mcntFPintPbar(0) = mx
+        CntFP.mcntFPintPbar(0) = intMAX
         CntFP.mcntFPintPbar(1) = 0
 
         ' The grid stays hidden while it is filled and is shown again once every row is written.
         mrsDENP.Visible = False
-        ' Rows must exist before the loop writes to them by index, and the index fip matches the
+        ' Rows must exist before the loop writes to them by index, and the index intY matches the
         ' row order of mdtbData.
         mrsDENP.RowCount = mdtbData.Rows.Count
         lblErrAll.Visible = True
         lblErr.Visible = False
         lblErrAll.Text = "エラー明細"
 
-        For fip = 0 To mx
+        For intY = 0 To intMAX
 
-            CntFP.mcntFPintPbar(1) = fip
+            CntFP.mcntFPintPbar(1) = intY
             CntFP.cntsubFP_Disp(COM_FkeyPnal_No.Pnal_BaseProgress)
 
-            r = mdtbData.Rows(fip)
+            Row = mdtbData.Rows(intY)
 
             ' A DELDATE of 99999999 marks a deleted line. Only 0 and 99999999 can reach here
             ' because of the DELDATE filter in the query. Cells 0 to 14 are coloured, so the row
             ' template must have at least 15 cells.
-            If CInt(r.Item("DELDATE")) = 99999999 Then
-                For frp = 0 To 14
-                    mrsDENP.Rows(fip).Cells(frp).Style.GradientStyle = GrapeCity.Win.MultiRow.GradientStyle.Horizontal
-                    mrsDENP.Rows(fip).Cells(frp).Style.BackColor = Color.Orange
+            If CInt(Row.Item("DELDATE")) = 99999999 Then
+                For intL = 0 To 14
+                    mrsDENP.Rows(intY).Cells(intL).Style.GradientStyle = GrapeCity.Win.MultiRow.GradientStyle.Horizontal
+                    mrsDENP.Rows(intY).Cells(intL).Style.BackColor = Color.Orange
                 Next
             End If
 
             ' A missing code comes back as 0 through NVL and shows as "0". Codes print with no
             ' digit grouping.
-            mrsDENP(fip, "U1").Value = Format(CLng(r.Item("JAN")), "#############0")
-            mrsDENP(fip, "D1").Value = CStr(r.Item("JANNM"))
+            mrsDENP(intY, "U1").Value = Format(CLng(Row.Item("JAN")), "#############0")
+            mrsDENP(intY, "D1").Value = CStr(Row.Item("JANNM"))
 
-            mrsDENP(fip, "U2").Value = CStr(r.Item("MAKERNM"))
-            mrsDENP(fip, "D2").Value = CStr(r.Item("HINBAN"))
+            mrsDENP(intY, "U2").Value = CStr(Row.Item("MAKERNM"))
+            mrsDENP(intY, "D2").Value = CStr(Row.Item("HINBAN"))
 
-            mrsDENP(fip, "U3").Value = CStr(r.Item("BUMONNM"))
+            mrsDENP(intY, "U3").Value = CStr(Row.Item("BUMONNM"))
             ' The lower cell of the department column is always cleared.
-            mrsDENP(fip, "D3").Value = ""
+            mrsDENP(intY, "D3").Value = ""
 
-            mrsDENP(fip, "U4").Value = CStr(r.Item("SIZENM"))
-            mrsDENP(fip, "D4").Value = CStr(r.Item("COLONM"))
+            mrsDENP(intY, "U4").Value = CStr(Row.Item("SIZENM"))
+            mrsDENP(intY, "D4").Value = CStr(Row.Item("COLONM"))
 
-            mrsDENP(fip, "D5").Value = CStr(r.Item("KISETUNM"))
+            mrsDENP(intY, "D5").Value = CStr(Row.Item("KISETUNM"))
 
-            If (gintInKubn = 3 Or gintInKubn = 4) And CDec(r.Item("DKIN")) <> 0 Then
+            If (gintInKubn = 3 Or gintInKubn = 4) And CDec(Row.Item("DKIN")) <> 0 Then
                 ' For slip kinds 3 and 4 the quantity shown is derived as cost total divided by
                 ' unit cost rather than taken from KOSU, e.g. DKEI 1500 / DKIN 300 shows 5. A line
                 ' with no unit cost shows KOSU.
                 ' Convert.ToInt32 rounds a fraction to the nearest even whole number, so 2.5 shows
                 ' as 2.
-                mrsDENP(fip, "U5").Value = Format(System.Convert.ToInt32(CDec(r.Item("DKEI")) / CDec(r.Item("DKIN"))), "####,##0")
+                mrsDENP(intY, "U5").Value = Format(System.Convert.ToInt32(CDec(Row.Item("DKEI")) / CDec(Row.Item("DKIN"))), "####,##0")
             Else
-                mrsDENP(fip, "U5").Value = Format(CInt(r.Item("KOSU")), "####,##0")
+                mrsDENP(intY, "U5").Value = Format(CInt(Row.Item("KOSU")), "####,##0")
             End If
-            mrsDENP(fip, "U6").Value = Format(CInt(r.Item("UKIN")), "####,##0")
-            mrsDENP(fip, "U7").Value = Format(CInt(r.Item("UKEI")), "####,###,##0")
+            mrsDENP(intY, "U6").Value = Format(CInt(Row.Item("UKIN")), "####,##0")
+            mrsDENP(intY, "U7").Value = Format(CInt(Row.Item("UKEI")), "####,###,##0")
 
             ' Cost columns D6 and D7 are filled only when the setting is 1. Otherwise they keep
             ' whatever the template holds.
             If gintIni下代表示 = 1 Then
 
-                mrsDENP(fip, "D6").Value = Format(CInt(r.Item("DKIN")), "####,##0")
-                mrsDENP(fip, "D7").Value = Format(CInt(r.Item("DKEI")), "####,###,##0")
+                mrsDENP(intY, "D6").Value = Format(CInt(Row.Item("DKIN")), "####,##0")
+                mrsDENP(intY, "D7").Value = Format(CInt(Row.Item("DKEI")), "####,###,##0")
 
             End If
         Next
