@@ -309,7 +309,7 @@ Partial Public Class mFrmSK_DENP_DISP
     Private Sub subMF_Index_Get_SName()
         Dim ColKeys(1) As DataColumn
 
-        ' Products are keyed by the pair MAIN and SUB, so lookups need both values.
+        ' Names are keyed by the pair MAIN and SUB, so lookups need both values.
         ColKeys(0) = gdtbSNAME.Columns.Add("MAIN", GetType(Integer))
         ColKeys(1) = gdtbSNAME.Columns.Add("SUB", GetType(Long))
         gdtbSNAME.PrimaryKey = ColKeys

@@ -816,9 +816,7 @@ Partial Public Class mFrmSK_DENP_DISP
 
     'ラベル名称取得
     Private Function FncLBCNT_Get(ByVal intCD As Integer) As String
-        Dim strRet As String = clsCommDB.FncSQL_Name(mcnnMate, "SELECT NM FROM LBCNT WHERE KAISYA = :KAISYA AND CD = :CD", gintInKaisya, intCD)
-
-        Return strRet
+        Return clsCommDB.FncSQL_Name(mcnnMate, "SELECT NM FROM LBCNT WHERE KAISYA = :KAISYA AND CD = :CD", gintInKaisya, intCD)
     End Function
 
     '発注明細表示

@@ -226,7 +226,7 @@ Partial Public Class mFrmSK_DENP_DISP
         CntFP.mcntFPcolBColor(8) = Color.LightGray
         CntFP.mcntFPcolFColor(8) = Color.Black
 
-        ' F11 opens the payment details dialog. It is disabled here, and nothing in this form
+        ' F11 opens the payment details dialog. It is disabled here; the sales slip display
         ' enables it.
         CntFP.mcntFPintF_FUNC(C_検索) = False
         CntFP.mcntFPstrL_NAME(C_検索) = "F11"
@@ -378,8 +378,6 @@ Partial Public Class mFrmSK_DENP_DISP
 
         FncGet_Exec = False
 
-        Dim MaxCount As Decimal = 0
-
         ' This repaints the form before the query runs, so the screen is drawn while the data
         ' loads.
         Me.Refresh()
@@ -388,8 +386,6 @@ Partial Public Class mFrmSK_DENP_DISP
 
             ' Rows from any earlier display are cleared before the new lines are added.
             mrsDENP.RowCount = 0
-
-            MaxCount = mdtbData.Rows.Count
 
             ' Zero rows clears the saved F12 state, shows the message and returns False, which
             ' makes the caller close the form.
