@@ -1,7 +1,7 @@
 Imports Oracle.DataAccess.Client
 Imports GrapeCity.Win.MultiRow
 
-' The jobs that start from the shown form: row buttons and dialogs, keys, captions, options,
+' What starts from the shown form: row buttons and dialogs, keys, captions, options,
 ' closing, error paths and a calling screen.
 Partial Public Class SlipTests
 
